@@ -130,7 +130,6 @@ Partial Public Class frmSerializacao
         '
         'RadioButton7
         '
-        Me.RadioButton7.Checked = True
         Me.RadioButton7.Location = New System.Drawing.Point(40, 24)
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Size = New System.Drawing.Size(80, 24)
