@@ -74,24 +74,27 @@ Partial Public Class frmSerializacao
                 Exit Sub
             End Try
 
-            If Me.xmlrdb.Checked Then
-                meuDs.WriteXml(S, XmlWriteMode.WriteSchema)
-            Else
-                If Me.xml1rdb.Checked Then
-                    Dim Xser As New Xml.Serialization.XmlSerializer(GetType(DataSet))
-                    Xser.Serialize(S, meuDs)
-
+            Try
+                If Me.xmlrdb.Checked Then
+                    meuDs.WriteXml(S, XmlWriteMode.WriteSchema)
                 Else
-                    If Me.binrdb.Checked Then
-                        Dim Bser As New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-                        Bser.Serialize(S, meuDs)
+                    If Me.xml1rdb.Checked Then
+                        Dim Xser As New Xml.Serialization.XmlSerializer(GetType(DataSet))
+                        Xser.Serialize(S, meuDs)
+
                     Else
-                        MsgBox("Selecione um tipo para serialização...", MsgBoxStyle.Critical, "Erro: tipo de serialização indefinida")
-                        Exit Sub
+                        If Me.binrdb.Checked Then
+                            Dim Bser As New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+                            Bser.Serialize(S, meuDs)
+                        Else
+                            MsgBox("Selecione um tipo para serialização...", MsgBoxStyle.Critical, "Erro: tipo de serialização indefinida")
+                            Exit Sub
+                        End If
                     End If
                 End If
-            End If
-            S.Close()
+            Finally
+                S.Close()
+            End Try
             MessageBox.Show("Serialização completa.", "Serializando dados", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Else
@@ -105,6 +108,8 @@ Partial Public Class frmSerializacao
         Else
             If Me.binrdb.Checked Then
                 Me.sfd.Filter = "Binary files (*.bin)|*.bin"
+            Else
+                Me.sfd.Filter = ""
             End If
         End If
         If Me.sfd.Filter <> "" Then

@@ -61,6 +61,15 @@ Public Class frmSerializacaoTests
     End Sub
 
     <Fact>
+    Public Sub SerializarSemTipoAvisaELiberaOArquivo()
+        ' Tab and Space reach the hidden RadioButton7, and then none of the three options is checked.
+        form.RadioButton7.Checked = True
+        Clicar(form.btnSalvar, IO.Path.Combine(pasta, "pedidos.xml"))
+        Assert.Equal("Erro: tipo de serialização indefinida", Clicar(form.btnSerializar))
+        IO.File.Open(form.txtArquivo.Text, IO.FileMode.Open, IO.FileAccess.Write).Close()
+    End Sub
+
+    <Fact>
     Public Sub SerializarEmPastaInexistenteMostraOErroComOGridCarregado()
         Dim arquivo As String = IO.Path.Combine(pasta, "nao existe", "pedidos.xml")
         Clicar(form.btnSalvar, arquivo)
